@@ -1,0 +1,25 @@
+Namespace My.Resources
+
+    'The program's images, read from My Project/Resources.resx.
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("ProgramBlocker.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property key() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("key"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+    End Module
+
+End Namespace
