@@ -14,14 +14,13 @@ Module CreatePassword
     Sub createnewpass()
 
         If frmNewPassword.TextBox1.Text = frmNewPassword.TextBox2.Text Then
-            Dim encText, decText, RecoveryText As String
+            Dim encText, RecoveryText As String
             Dim txt As String = frmNewPassword.TextBox1.Text
             encText = Encrypt(txt)
             Dim recoverytxt As String = frmNewPassword.TextBox3.Text & vbNewLine & frmNewPassword.TextBox4.Text
             RecoveryText = Encrypt(recoverytxt)
             SaveEncryptedQuestions(RecoveryText)
             SaveEncryptedTextToFile(encText)
-            decText = Decrypt(encText)
             MsgBox("Password has been successfully created.", MsgBoxStyle.Information, "Created.")
             Application.Restart()
         Else
@@ -62,8 +61,6 @@ Module CreatePassword
     End Sub
 
     Sub SaveEncryptedQuestions(ByVal encryptedText As String)
-
-        Dim dir As String = Application.StartupPath
 
         If Not Directory.Exists(fullpath) Then
             Directory.CreateDirectory(fullpath)
